@@ -34,7 +34,8 @@ Friend Class Site
         Dim fields As New Dictionary(Of String, String)
         For Each input As Match In Regex.Matches(Html, "<input ([^>]*)>")
             Dim name As String = Attribute(input, "name")
-            If name <> "" AndAlso (Attribute(input, "type") <> "checkbox" OrElse input.Value.Contains("checked")) Then
+            Dim type As String = Attribute(input, "type")
+            If name <> "" AndAlso type <> "submit" AndAlso (type <> "checkbox" OrElse input.Value.Contains("checked")) Then
                 fields(name) = Attribute(input, "value")
             End If
         Next
@@ -47,7 +48,7 @@ Friend Class Site
     End Sub
 
     Private Shared Function Attribute(ByVal input As Match, ByVal name As String) As String
-        Return Web.HttpUtility.HtmlDecode(Regex.Match(input.Value, " " & name & "=""([^""]*)""").Groups(1).Value)
+        Return WebUtility.HtmlDecode(Regex.Match(input.Value, " " & name & "=""([^""]*)""").Groups(1).Value)
     End Function
 
     ''' <summary>The list's rows as text: each row's cells and input values, tags left out.</summary>
