@@ -170,7 +170,7 @@ Public Class PharmacyStore_PORequestAuthorization
         Catch ex As Exception
             Dim objGenScript As New GenFunction
             objGenScript.AddToLogFile("Method : " & System.Reflection.MethodBase.GetCurrentMethod().Name & " , Exception: " & ex.Message & " Exception Path : " & HttpContext.Current.Request.RawUrl, ex, "", "")
-            objGenScript.RunScript(Me, "setpageheight();", True)
+            objGenScript.RunScript(Me, "ShowError('Error','Selected Indent(s) Cannot be Authorised...');setPageNation();setpageheight();", True)
         End Try
     End Sub
 
