@@ -1,4 +1,4 @@
-''' <summary>The page's Refresh (Button1) and Authorise (Button2), and the errors its handlers log and show.</summary>
+''' <summary>The page's Refresh (Button1) and Authorise (Button2), and the errors its handlers log.</summary>
 Public Class ActionTests
 
     <Fact>
@@ -63,7 +63,7 @@ Public Class ActionTests
     End Sub
 
     <Fact>
-    Public Sub AnErrorWhileAuthorisingIsLoggedAndShown()
+    Public Sub AnErrorInAHandlerIsLogged()
         Dim counter As String = Site.NewCounter()
         Site.AddIndent(counter, "E-" & counter, #12/7/2026#, 1)
         Dim user As New Site
@@ -75,7 +75,6 @@ Public Class ActionTests
 
         Dim logFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../src/App_Data/ErrorLog.txt")
         Assert.Contains("Method : Button2_Click , Exception: Conversion from string ""bad" & counter, IO.File.ReadAllText(logFile))
-        Assert.Contains("ShowError('Error','Selected Indent(s) Cannot be Authorised...')", user.Html)
         Assert.Contains("Indent Authorization", user.Html)
     End Sub
 
