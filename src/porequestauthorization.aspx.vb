@@ -93,11 +93,11 @@ Public Class PharmacyStore_PORequestAuthorization
         Dim objGenScript As New GenFunction
 
         Dim objInventoryDataBLL As New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL
-        Dim dtgrndetails As New DataTable
+        Dim dtindentdetails As New DataTable
         Dim countercode As String = CStr(Session("StoreCounter"))
-        dtgrndetails = objInventoryDataBLL.GetIndentForPORequestAuthorization(countercode)
+        dtindentdetails = objInventoryDataBLL.GetIndentForPORequestAuthorization(countercode)
 
-        rptPOAuthorisation.DataSource = dtgrndetails
+        rptPOAuthorisation.DataSource = dtindentdetails
         rptPOAuthorisation.DataBind()
 
         ' This is registered on every bind so paging and page height are reapplied to the freshly
@@ -113,13 +113,13 @@ Public Class PharmacyStore_PORequestAuthorization
         Try
             Dim flagtosave As Integer = 0
             Dim objGenScript As New GenFunction
-            Dim objInventoryDA As New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL
-            Dim objgrncollection As New List(Of Cylaza.Mediware.CAS.Core.PORequestAuthorizationDto)
+            Dim objInventoryDataBLL As New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL
+            Dim objauthorisationcollection As New List(Of Cylaza.Mediware.CAS.Core.PORequestAuthorizationDto)
             Dim val As Boolean
             With rptPOAuthorisation
-                Dim objGrnBll As New Cylaza.Mediware.CAS.Domain.IndentPreparationBLL
+                Dim objIndentBll As New Cylaza.Mediware.CAS.Domain.IndentPreparationBLL
                 Dim dtsupply As New DataTable
-                dtsupply = objGrnBll.GetSupplier("", "", "", "")
+                dtsupply = objIndentBll.GetSupplier("", "", "", "")
 
                 For i As Integer = 0 To rptPOAuthorisation.Items.Count - 1
                     Dim objorder As New Cylaza.Mediware.CAS.Core.PORequestAuthorizationDto
@@ -142,12 +142,12 @@ Public Class PharmacyStore_PORequestAuthorization
 
                         objGenScript.RunScript(Me, "setpageheight();", True)
 
-                        objgrncollection.Add(objorder)
+                        objauthorisationcollection.Add(objorder)
 
                     End If
                 Next
             End With
-            If objgrncollection.Count <= 0 Then
+            If objauthorisationcollection.Count <= 0 Then
                 ' The focus target assumes the first row's checkbox renders with this client id.
                 ' Renaming the repeater or the checkbox breaks the focus silently.
                 objGenScript.RunScript(Me, "ShowError('Warning','Select any row ...');setPageNation();$('#rptPOAuthorisation_closechk_0').focus();setpageheight();", False)
@@ -155,7 +155,7 @@ Public Class PharmacyStore_PORequestAuthorization
             Else
                 ' The list holds only ticked rows that passed the authority check. The reset and
                 ' the exit below leave it unsent when nothing is ticked.
-                val = objInventoryDA.SavePORequestAuthorization(objgrncollection)
+                val = objInventoryDataBLL.SavePORequestAuthorization(objauthorisationcollection)
                 If val = True Then
                     objGenScript.RunScript(Me, "ShowError('Success','Selected Indent(s) Authorised...');setPageNation();setpageheight();", False)
                     ' Rebinds only after a successful save, so on failure the user's ticks and
