@@ -57,25 +57,6 @@ Public Class PharmacyStore_PORequestAuthorization
         Dim objGenScript As New GenFunction
         Try
             If e.Item.ItemType = ListItemType.Item Or e.Item.ItemType = ListItemType.AlternatingItem Then
-
-                Dim txtGrnNumber As New HtmlInputText
-                Dim txtGrnDate As New HtmlInputText
-                Dim txtSupName As New HtmlInputText
-                Dim hdnSupCode As New HtmlInputHidden
-                Dim txtSupCode As New HtmlInputText
-                Dim hdnBalQty As New HtmlInputHidden
-                Dim hdnGrnSlno As New HtmlInputHidden
-                Dim hdnGrnIssSlno As New HtmlInputHidden
-
-                hdnSupCode = CType(e.Item.FindControl("conshidden"), HtmlInputHidden)
-                txtSupCode = CType(e.Item.FindControl("constxt"), HtmlInputText)
-                Dim dtcommon As New DataTable
-
-                Dim supplypurdt As New DataTable
-                Dim dtitemdetails As New DataTable
-                Dim supplierchargesdt As New DataTable
-                Dim objchrgbll As New Cylaza.Mediware.CAS.Domain.IndentPreparationBLL
-
             End If
 
         Catch ex As Exception
@@ -90,12 +71,9 @@ Public Class PharmacyStore_PORequestAuthorization
     ''' Page_Load's handler on the first load, but not when it is called from a button.
     ''' </summary>
     Sub rptbind()
-        Dim objGenScript As New GenFunction
-
         Dim objInventoryDataBLL As New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL
-        Dim dtindentdetails As New DataTable
         Dim countercode As String = CStr(Session("StoreCounter"))
-        dtindentdetails = objInventoryDataBLL.GetIndentForPORequestAuthorization(countercode)
+        Dim dtindentdetails As DataTable = objInventoryDataBLL.GetIndentForPORequestAuthorization(countercode)
 
         rptPOAuthorisation.DataSource = dtindentdetails
         rptPOAuthorisation.DataBind()
@@ -111,15 +89,13 @@ Public Class PharmacyStore_PORequestAuthorization
 
     Protected Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Try
-            Dim flagtosave As Integer = 0
             Dim objGenScript As New GenFunction
             Dim objInventoryDataBLL As New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL
             Dim objauthorisationcollection As New List(Of Cylaza.Mediware.CAS.Core.PORequestAuthorizationDto)
             Dim val As Boolean
             With rptPOAuthorisation
                 Dim objIndentBll As New Cylaza.Mediware.CAS.Domain.IndentPreparationBLL
-                Dim dtsupply As New DataTable
-                dtsupply = objIndentBll.GetSupplier("", "", "", "")
+                Dim dtsupply As DataTable = objIndentBll.GetSupplier("", "", "", "")
 
                 For i As Integer = 0 To rptPOAuthorisation.Items.Count - 1
                     Dim objorder As New Cylaza.Mediware.CAS.Core.PORequestAuthorizationDto
