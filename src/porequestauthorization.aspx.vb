@@ -67,8 +67,8 @@ Public Class PharmacyStore_PORequestAuthorization
     End Sub
 
     ''' <summary>
-    ''' This method has no Try. A failure while reading the counter's indents is logged by
-    ''' Page_Load's handler on the first load, but not when it is called from a button.
+    ''' This method has no Try. A failure while reading the counter's indents is logged by the
+    ''' handlers of Page_Load and Button2, but not when Button1 calls it.
     ''' </summary>
     Sub rptbind()
         Dim objInventoryDataBLL As New Cylaza.Mediware.CAS.Domain.PharmacyStoreBLL
@@ -129,8 +129,7 @@ Public Class PharmacyStore_PORequestAuthorization
                 objGenScript.RunScript(Me, "ShowError('Warning','Select any row ...');setPageNation();$('#rptPOAuthorisation_closechk_0').focus();setpageheight();", False)
                 Exit Sub
             Else
-                ' The list holds only ticked rows that passed the authority check. The reset and
-                ' the exit below leave it unsent when nothing is ticked.
+                ' The list holds only ticked rows that passed the authority check.
                 val = objInventoryDataBLL.SavePORequestAuthorization(objauthorisationcollection)
                 If val = True Then
                     objGenScript.RunScript(Me, "ShowError('Success','Selected Indent(s) Authorised...');setPageNation();setpageheight();", False)
